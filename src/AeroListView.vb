@@ -11,7 +11,7 @@ Public Class AeroListView
 
 
     <DllImport("uxtheme.dll", CharSet:=CharSet.Unicode)>
-    Private Shared Function SetWindowTheme(handle As IntPtr, subAppName As String, subIdLast As String) As Integer
+    Private Shared Function SetWindowTheme(handle As IntPtr, subAppName As String, subIdList As String) As Integer
     End Function
 
     ''' <summary>
